@@ -417,6 +417,23 @@ Errorobj:
 
 	End Sub
 
+	' Reads back the 120 values that SaveAFile writes, in the same order. A cancelled Open dialog
+	' leaves sourcefile empty, and then the program is left as it was.
+	Sub LoadAFile()
+		Dim cnt2, cnt3 As Integer
+
+		If sourcefile = "" Then Exit Sub
+		FileOpen(1, sourcefile, OpenMode.Random)
+		For cnt2 = 1 To 30
+			For cnt3 = 1 To 4
+				FileGetObject(1, UIstore(cnt2, cnt3))
+			Next cnt3
+		Next cnt2
+		FileClose(1)
+
+		Call RetrieveUI()
+	End Sub
+
 	Private Sub SaveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem.Click
 		Call SaveAFile()
 	End Sub
