@@ -8,6 +8,9 @@ Partial Friend Class MainFrm
 
 		Dim sSend As String
 
+		' Mono's SerialPort never raises DataReceived, so there the waiting bytes are handed on here.
+		If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Comm1.IsOpen Then Comm1_OnComm(Comm1, EventArgs.Empty)
+
 		scaler = Line10.Text - 10
 
 		' Save needs a path, so it stays disabled until Save As or Open sets one.
