@@ -29,9 +29,9 @@ Partial Friend Class MainFrm
 				' or a closed port, uses up a tick without sending.
 				Do While done = False
 					CommandNo = CommandNo + 1
-					' On the last page a pass ends after row 9. The repeat count rises, and the
+					' On the last page a pass ends after row 10. The repeat count rises, and the
 					' run stops once it reaches TxtRepeats, which is read again on each pass.
-					If Line10.Text = 30 And CommandNo > 9 Then
+					If Line10.Text = 30 And CommandNo > 10 Then
 						CommandNo = 1
 						Repeats = Repeats + 1
 						NumRepeats = Val(TxtRepeats.Text)
@@ -131,7 +131,7 @@ Partial Friend Class MainFrm
 					End If
 
 					'check if this command line is active
-					If sCmd <> "" Then
+					If sCmd <> "" And bRun = True Then
 						If Comm1.IsOpen = True Then
 							TxtStep.Text = Str(CommandNo + scaler)
 							TxtOut.Text = sSend

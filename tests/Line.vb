@@ -13,6 +13,7 @@ Class Line
     ReadOnly Property Name As String
     Private ReadOnly socat As Process
     Private ReadOnly far As SerialPort
+    Private ReadOnly farName As String
 
     Sub New()
         Dim n = 10
@@ -20,7 +21,7 @@ Class Line
             n += 1
         Loop
         Name = "/dev/ttyS" & n
-        Dim farName = Path.Combine(Path.GetTempPath(), "nornenor-test" & n)
+        farName = Path.Combine(Path.GetTempPath(), "nornenor-test" & Guid.NewGuid().ToString("N"))
         socat = Process.Start(New ProcessStartInfo("socat", $"pty,raw,echo=0,link={Name} pty,raw,echo=0,link={farName}") With {.UseShellExecute = False})
         Dim deadline = DateTime.Now.AddSeconds(5)
         Do Until File.Exists(Name) AndAlso File.Exists(farName)
@@ -58,21 +59,23 @@ Class Line
         Return text
     End Function
 
-    ''' <summary>True when nothing more arrives from the program within the given time.</summary>
+    ''' <summary>True when no more than the LF of a line already read arrives within the given time.</summary>
     Function Quiet(milliseconds As Integer) As Boolean
         Dim deadline = DateTime.Now.AddMilliseconds(milliseconds)
         Do While DateTime.Now < deadline
             Application.DoEvents()
             Threading.Thread.Sleep(10)
         Loop
-        Return far.BytesToRead = 0
+        Return far.BytesToRead = 0 OrElse far.ReadExisting().Replace(vbLf, "") = ""
     End Function
 
     Sub Dispose() Implements IDisposable.Dispose
         far.Close()
         socat.Kill()
         socat.WaitForExit()
-        If Directory.GetFiles("/dev", Path.GetFileName(Name)).Length > 0 Then File.Delete(Name)
+        ' socat, killed, leaves its links behind.
+        File.Delete(Name)
+        File.Delete(farName)
     End Sub
 
 End Class
