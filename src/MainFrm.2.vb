@@ -81,7 +81,7 @@ Partial Friend Class MainFrm
 		
 		Dim bValidCmd As Boolean
 		Dim lAddr As Object
-		Dim lValue As Integer
+		Dim lValue As Double
 		
 		Dim sValue As String
 		Dim sPotCmd As Object
@@ -103,8 +103,7 @@ Partial Friend Class MainFrm
 		' IsNumeric("") is False, so a command with nothing after column 8 fails every parameter
 		' check below. Leading spaces before the number are accepted.
 		If IsNumeric(sValue) = True Then 'Is the value numeric?
-			' Val returns a Double and Option Strict Off converts it implicitly; a numeric tail
-			' outside the Integer range, such as "1E20", throws here.
+			' Val returns a Double, so a numeric tail of any size, such as "1E20", is taken.
 			lValue = Val(sValue)
 			bValidCmd = True
 			

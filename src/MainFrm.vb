@@ -68,8 +68,9 @@ Partial Friend Class MainFrm
     End Sub
 
     ''' <summary>
-    ''' Runs on a worker thread, not the UI thread. It assembles reply lines one character at a time
-    ''' across calls, because a reply can arrive split over several DataReceived events.
+    ''' DataReceived runs it on a worker thread, so it hands itself on to the UI thread. It assembles
+    ''' reply lines one character at a time across calls, because a reply can arrive split over
+    ''' several DataReceived events.
     ''' </summary>
     Private Sub Comm1_OnComm(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Comm1.DataReceived
         Dim ch As String
@@ -77,9 +78,11 @@ Partial Friend Class MainFrm
         Dim bytes_waiting As Short
         Dim pos As Short
 
-        ' Avoid cross thread operations and prevents
-        ' GUI crashing
-        Control.CheckForIllegalCrossThreadCalls = False
+        ' The form's controls are changed on the UI thread only.
+        If InvokeRequired Then
+            BeginInvoke(New EventHandler(AddressOf Comm1_OnComm), eventSender, eventArgs)
+            Exit Sub
+        End If
 
         ' Keeps reading until the receive buffer is empty, so one event can complete several reply
         ' lines.
@@ -245,7 +248,7 @@ Partial Friend Class MainFrm
 
         ' Read home postions previously  stored
         If sCmd = "PSTT" Then
-            StepperNo = Val(Mid(nums, 2, 2))
+            StepperNo = Val(Mid(sResponse, 2, 2))
 
             nums = Mid(sResponse, 4)
             nums = Trim(nums)

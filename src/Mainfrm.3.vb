@@ -392,6 +392,7 @@ Errorobj:
 			Do While Cnt3 < 30
 				For cnt2 = 2 To 4
 					UIstore(Cnt3, cnt2) = UIstore(Cnt3 + 1, cnt2)
+					If Cnt3 = 29 Then UIstore(30, cnt2) = ""
 				Next cnt2
 				Cnt3 = Cnt3 + 1
 			Loop
@@ -420,12 +421,10 @@ Errorobj:
 
 	End Sub
 
-	' Reads back the 120 values that SaveAFile writes, in the same order. A cancelled Open dialog
-	' leaves sourcefile empty, and then the program is left as it was.
+	' Reads back the 120 values that SaveAFile writes, in the same order.
 	Sub LoadAFile()
 		Dim cnt2, cnt3 As Integer
 
-		If sourcefile = "" Then Exit Sub
 		FileOpen(1, sourcefile, OpenMode.Random)
 		For cnt2 = 1 To 30
 			For cnt3 = 1 To 4
@@ -466,7 +465,7 @@ Errorobj:
 		myOpenFile.Title = "Open SetUp File"
 		myOpenFile.Filter = "All files (*.SUF)|*.SUF"
 		myOpenFile.FilterIndex = 2
-		myOpenFile.ShowDialog()
+		If myOpenFile.ShowDialog() = DialogResult.Cancel Then Exit Sub
 
 		sourcefile = myOpenFile.FileName
 		Call LoadAFile()

@@ -134,10 +134,14 @@ Public Class ProgramTests
                 form.CmdNext.PerformClick()
                 Assert.Equal("29 @03 PSTT ", Row(form, 9))
                 Assert.Equal("30 @04 STAT ", Row(form, 10))
-                ' A cancelled dialog leaves the program as it was.
+                ' A cancelled dialog leaves the program, and the file that Save writes, as they were.
                 Ui.Answer(AddressOf form.OpenToolStripMenuItem.PerformClick, Nothing)
                 Assert.Equal("30 @04 STAT ", Row(form, 10))
                 Assert.True(form.Visible)
+                SetRow(form, 10, "@01", "STOP", "")
+                form.SaveToolStripMenuItem.PerformClick()
+                Ui.Answer(AddressOf form.OpenToolStripMenuItem.PerformClick, path)
+                Assert.Equal("30 @01 STOP ", Row(form, 10))
             End Sub)
         IO.File.Delete(path)
     End Sub
