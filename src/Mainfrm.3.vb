@@ -389,10 +389,10 @@ Errorobj:
 		GotoNo = InputBox("Delete line:", "DELETE")
 		If IsNumeric(GotoNo) Then
 			Cnt3 = GotoNo
-			Do While Cnt3 < 30
+			Do While Cnt3 <= 30
 				For cnt2 = 2 To 4
 					UIstore(Cnt3, cnt2) = UIstore(Cnt3 + 1, cnt2)
-					If Cnt3 = 29 Then UIstore(30, cnt2) = ""
+					If Cnt3 = 30 Then UIstore(30, cnt2) = ""
 				Next cnt2
 				Cnt3 = Cnt3 + 1
 			Loop
