@@ -81,7 +81,7 @@ Partial Class MainFrm
     Private UIstore(31, 4) As Object
     Private ctrl As System.Windows.Forms.Control
     Private sourcefile As String
-    Private scaler As Integer
+    Private pageOffset As Integer
     Private pageguard As Boolean = False
     Private sResponse As Object
     Private sFirstResponse As Object

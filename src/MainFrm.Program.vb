@@ -11,7 +11,7 @@ Partial Friend Class MainFrm
 		' Mono's SerialPort never raises DataReceived, so there the waiting bytes are handed on here.
 		If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Comm1.IsOpen Then Comm1_OnComm(Comm1, EventArgs.Empty)
 
-		scaler = Line10.Text - 10
+		pageOffset = Line10.Text - 10
 
 		' Save needs a path, so it stays disabled until Save As or Open sets one.
 		If sourcefile = "" Then
@@ -133,7 +133,7 @@ Partial Friend Class MainFrm
 					'check if this command line is active
 					If sCmd <> "" And bRun = True Then
 						If Comm1.IsOpen = True Then
-							TxtStep.Text = Str(CommandNo + scaler)
+							TxtStep.Text = Str(CommandNo + pageOffset)
 							TxtOut.Text = sSend
 							Dim s1 As String
 
@@ -284,12 +284,12 @@ Partial Friend Class MainFrm
 			If TypeOf ctrl Is Label Then
 				Dim Num As Integer
 				If ctrl.Name.StartsWith("Line") Then
-					' The digits after the prefix give the row, and the row plus scaler gives the
+					' The digits after the prefix give the row, and the row plus pageOffset gives the
 					' program line. Row 3 at offset 10 is stored at 13.
 					Num = Convert.ToInt32(Mid(ctrl.Name, 5))
 					' Column 1 holds the row label, 2 the address, 3 the command and 4 the
 					' parameters.
-					UIstore(Num + scaler, 1) = ctrl.Text
+					UIstore(Num + pageOffset, 1) = ctrl.Text
 				End If
 			End If
 
@@ -297,11 +297,11 @@ Partial Friend Class MainFrm
 				Dim Num As Integer
 				If ctrl.Name.StartsWith("CboMotor") Then
 					Num = Convert.ToInt32(Mid(ctrl.Name, 9))
-					UIstore(Num + scaler, 2) = ctrl.Text
+					UIstore(Num + pageOffset, 2) = ctrl.Text
 				End If
 				If ctrl.Name.StartsWith("CboCmd") Then
 					Num = Convert.ToInt32(Mid(ctrl.Name, 7))
-					UIstore(Num + scaler, 3) = ctrl.Text
+					UIstore(Num + pageOffset, 3) = ctrl.Text
 				End If
 			End If
 
@@ -309,7 +309,7 @@ Partial Friend Class MainFrm
 				Dim Num As Integer
 				If ctrl.Name.StartsWith("TxtParam") Then
 					Num = Convert.ToInt32(Mid(ctrl.Name, 9))
-					UIstore(Num + scaler, 4) = ctrl.Text
+					UIstore(Num + pageOffset, 4) = ctrl.Text
 				End If
 			End If
 		Next ctrl
@@ -320,19 +320,19 @@ Partial Friend Class MainFrm
 		For Cnt = 1 To 30
 			For Each ctrl In ProgramBox.Controls
 				If ctrl.Name = String.Format("Line{0}", Cnt) Then
-					ctrl.Text = UIstore(Cnt + scaler, 1)
+					ctrl.Text = UIstore(Cnt + pageOffset, 1)
 				End If
 
 				If ctrl.Name = String.Format("CboMotor{0}", Cnt) Then
-					ctrl.Text = UIstore(Cnt + scaler, 2)
+					ctrl.Text = UIstore(Cnt + pageOffset, 2)
 				End If
 
 				If ctrl.Name = String.Format("CboCmd{0}", Cnt) Then
-					ctrl.Text = UIstore(Cnt + scaler, 3)
+					ctrl.Text = UIstore(Cnt + pageOffset, 3)
 				End If
 
 				If ctrl.Name = String.Format("TxtParam{0}", Cnt) Then
-					ctrl.Text = UIstore(Cnt + scaler, 4)
+					ctrl.Text = UIstore(Cnt + pageOffset, 4)
 				End If
 			Next ctrl
 		Next Cnt
@@ -344,12 +344,12 @@ Partial Friend Class MainFrm
 
 	Sub PageForward()
 		' Offsets 0, 10 and 20 give three pages of ten rows each.
-		If scaler > 10 Then
+		If pageOffset > 10 Then
 			MsgBox("Control is at its limit", , "ERROR")
 		Else
 			' The current page is stored under its old offset before the offset changes.
 			Call StoreUI()
-			scaler = scaler + 10
+			pageOffset = pageOffset + 10
 			Call RetrieveUI()
 		End If
 	End Sub
@@ -492,11 +492,11 @@ Errorobj:
 	End Sub
 
 	Sub PageBack()
-		If scaler < 1 Then
+		If pageOffset < 1 Then
 			MsgBox("Control is at its limit", , "ERROR")
 		Else
 			Call StoreUI()
-			scaler = scaler - 10
+			pageOffset = pageOffset - 10
 			Call RetrieveUI()
 		End If
 	End Sub
