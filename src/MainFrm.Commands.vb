@@ -80,11 +80,11 @@ Partial Friend Class MainFrm
 		' or backward if negative (either forward or backward there is a preceding - sign)
 		
 		Dim bValidCmd As Boolean
-		Dim lAddr As Object
+		Dim bSend As Object
 		Dim lValue As Double
 		
 		Dim sValue As String
-		Dim sPotCmd As Object
+		Dim sPotAddr As Object
 		
 		bValidCmd = False
 		
@@ -92,7 +92,7 @@ Partial Friend Class MainFrm
 		sS = UCase(sS)
 		sCmd = ""
 		
-		sPotCmd = Val(Mid(sS, 2, 2)) 'Get possible address (should be the motor address - the user specifies. But to
+		sPotAddr = Val(Mid(sS, 2, 2)) 'Get possible address (should be the motor address - the user specifies. But to
 		' not change the first code, I just changed the two chars after the @ to be the address as in.
 		' A ZERO ADDRESS IS INVALID - ADDR ONLY BETWEEN 1 - 30; 23-Feb-04
 		
@@ -109,16 +109,16 @@ Partial Friend Class MainFrm
 			
 		End If
 		
-		' Acts as the send flag: it becomes True only when a listed command passes its check, and
-		' only then is the string written to the port.
-		lAddr = False 'added June 20, 2006
+		' Becomes True only when a listed command passes its check, and only then is the string
+		' written to the port.
+		bSend = False 'added June 20, 2006
 		
 		' A command that is not listed here gets no message; it is neither echoed nor sent.
 		Select Case sCmd
 			Case "POSN"
 				If bValidCmd Then
 					TxtOut.Text = sS
-					lAddr = True
+					bSend = True
 				Else
 					MsgBox("Parameter missing for POSN command")
 				End If
@@ -128,12 +128,12 @@ Partial Friend Class MainFrm
 			Case "PSTT"
 				
 				TxtOut.Text = sS
-				lAddr = True
+				bSend = True
 				
 			Case "AMOV"
 				If bValidCmd Then
 					TxtOut.Text = sS
-					lAddr = True
+					bSend = True
 				Else
 					MsgBox("Parameter missing for AMOV command")
 				End If
@@ -141,38 +141,38 @@ Partial Friend Class MainFrm
 			Case "RMOV"
 				If bValidCmd Then
 					TxtOut.Text = sS
-					lAddr = True
+					bSend = True
 				Else
 					MsgBox("Parameter missing for RMOV command")
 				End If
 			Case "SAMV"
 				If bValidCmd Then
 					TxtOut.Text = sS
-					lAddr = True
+					bSend = True
 				Else
 					MsgBox("Parameter missing for SAMV command")
 				End If
 			Case "SRMV"
 				If bValidCmd Then
 					TxtOut.Text = sS
-					lAddr = True
+					bSend = True
 				Else
 					MsgBox("Parameter missing for SRMV command")
 				End If
 			Case "STOP"
 				
 				TxtOut.Text = sS
-				lAddr = True
+				bSend = True
 				
 			Case "STAT"
 				
 				TxtOut.Text = sS
-				lAddr = True
+				bSend = True
 				
 			Case "ACCF" 'new code added 23-Feb-04
 				If bValidCmd Then
 					TxtOut.Text = sS
-					lAddr = True
+					bSend = True
 				Else
 					MsgBox("Parameter missing for ACCF command")
 				End If
@@ -180,7 +180,7 @@ Partial Friend Class MainFrm
 			Case "ACCS"
 				If bValidCmd Then
 					TxtOut.Text = sS
-					lAddr = True
+					bSend = True
 				Else
 					MsgBox("Parameter missing for ACCS command")
 				End If
@@ -188,7 +188,7 @@ Partial Friend Class MainFrm
 			Case "ACCI"
 				If bValidCmd Then
 					TxtOut.Text = sS
-					lAddr = True
+					bSend = True
 				Else
 					MsgBox("Parameter missing for ACCI command")
 				End If
@@ -196,7 +196,7 @@ Partial Friend Class MainFrm
 			Case "DRON"
 				If bValidCmd Then
 					TxtOut.Text = sS
-					lAddr = True
+					bSend = True
 				Else
 					MsgBox("Parameter missing for DRON command")
 				End If
@@ -204,12 +204,12 @@ Partial Friend Class MainFrm
 			Case "DROF"
 				
 				TxtOut.Text = sS
-				lAddr = True
+				bSend = True
 				
 			Case "DRST"
 				
 				TxtOut.Text = sS
-				lAddr = True
+				bSend = True
 				
 				''''''''''''''''''''''''''''''CYLELIX-specific commands'''''''''''''''''
 				
@@ -217,7 +217,7 @@ Partial Friend Class MainFrm
 			Case "OPTN" 'OPTN cmd requires a motor address. Normally the optn cmd does not
 				If bValidCmd Then
 					TxtOut.Text = sS
-					lAddr = True
+					bSend = True
 				Else
 					MsgBox("Parameter missing for OPTN command")
 				End If
@@ -226,7 +226,7 @@ Partial Friend Class MainFrm
 				' As written, SAVE is sent only when a numeric tail is present.
 				If bValidCmd Then 'Actually SAVE cmd does not have numeric param - may eliminate the bvalidcmd if writing cumbersome in practice
 					TxtOut.Text = sS
-					lAddr = True
+					bSend = True
 				Else
 					MsgBox("Parameter missing for SAVE command")
 				End If
@@ -234,7 +234,7 @@ Partial Friend Class MainFrm
 			Case "REL1"
 				If bValidCmd Then
 					TxtOut.Text = sS
-					lAddr = True
+					bSend = True
 				Else
 					MsgBox("Parameter missing for REL1 command")
 				End If
@@ -242,7 +242,7 @@ Partial Friend Class MainFrm
 			Case "REL2"
 				If bValidCmd Then
 					TxtOut.Text = sS
-					lAddr = True
+					bSend = True
 				Else
 					MsgBox("Parameter missing for REL2 command")
 				End If
@@ -250,7 +250,7 @@ Partial Friend Class MainFrm
 			Case "BAUD"
 				If bValidCmd Then
 					TxtOut.Text = sS
-					lAddr = True
+					bSend = True
 				Else
 					MsgBox("Parameter missing for BAUD command")
 				End If
@@ -259,7 +259,7 @@ Partial Friend Class MainFrm
 		
 		' The full upper-cased string is sent, address and parameter included, not only the
 		' command field.
-		If lAddr = True Then 'Then send the command
+		If bSend = True Then 'Then send the command
 			' While the port is closed, a valid command is still echoed in TxtOut but nothing is
 			' written, and no message is shown.
 			If Comm1.IsOpen Then
