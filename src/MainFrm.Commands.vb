@@ -615,7 +615,7 @@ Partial Friend Class MainFrm
 		
 		
 		'Set Up Motor Array With Nos 1 to 30
-		For K = 1 To 30
+		For K = 1 To MAX_COMMANDS
 			' UIstore must already be dimensioned to at least (30, 1) before Load runs, or this
 			' throws. Index 0 is never filled.
 			UIstore(K, 1) = CStr(K)

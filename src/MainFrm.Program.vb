@@ -31,7 +31,7 @@ Partial Friend Class MainFrm
 					CommandNo = CommandNo + 1
 					' On the last page a pass ends after row 10. The repeat count rises, and the
 					' run stops once it reaches TxtRepeats, which is read again on each pass.
-					If Line10.Text = 30 And CommandNo > 10 Then
+					If Line10.Text = MAX_COMMANDS And CommandNo > 10 Then
 						CommandNo = 1
 						Repeats = Repeats + 1
 						NumRepeats = Val(TxtRepeats.Text)
@@ -358,7 +358,7 @@ Partial Friend Class MainFrm
 		Dim cnt2, GotoNo As Integer
 		Dim entries As Integer
 
-		entries = 30
+		entries = MAX_COMMANDS
 
 		' A cancelled or non-numeric entry fails the conversion to Integer, and the sub ends here
 		' with nothing shifted.
@@ -389,10 +389,10 @@ Errorobj:
 		GotoNo = InputBox("Delete line:", "DELETE")
 		If IsNumeric(GotoNo) Then
 			Cnt3 = GotoNo
-			Do While Cnt3 <= 30
+			Do While Cnt3 <= MAX_COMMANDS
 				For cnt2 = 2 To 4
 					UIstore(Cnt3, cnt2) = UIstore(Cnt3 + 1, cnt2)
-					If Cnt3 = 30 Then UIstore(30, cnt2) = ""
+					If Cnt3 = MAX_COMMANDS Then UIstore(MAX_COMMANDS, cnt2) = ""
 				Next cnt2
 				Cnt3 = Cnt3 + 1
 			Loop
@@ -412,7 +412,7 @@ Errorobj:
 		FileOpen(1, sourcefile, OpenMode.Random)
 		' Writes 120 values in order, rows 1 to 30 and then columns 1 to 4, including the line
 		' labels.
-		For cnt2 = 1 To 30
+		For cnt2 = 1 To MAX_COMMANDS
 			For cnt3 = 1 To 4
 				FilePutObject(1, UIstore(cnt2, cnt3))
 			Next cnt3
@@ -426,7 +426,7 @@ Errorobj:
 		Dim cnt2, cnt3 As Integer
 
 		FileOpen(1, sourcefile, OpenMode.Random)
-		For cnt2 = 1 To 30
+		For cnt2 = 1 To MAX_COMMANDS
 			For cnt3 = 1 To 4
 				FileGetObject(1, UIstore(cnt2, cnt3))
 			Next cnt3
@@ -450,8 +450,7 @@ Errorobj:
 
 		Result = SaveFileDialog1.ShowDialog()
 
-		' 2 is DialogResult.Cancel.
-		If Result = 2 Then
+		If Result = DialogResult.Cancel Then
 			Exit Sub
 		End If
 
@@ -478,7 +477,7 @@ Errorobj:
 
 		' Column 1 is left as it is, so the line labels, and the offset taken from Line10, still
 		' hold.
-		For cnt = 1 To 30
+		For cnt = 1 To MAX_COMMANDS
 			For cnt2 = 2 To 4
 				UIstore(cnt, cnt2) = ""
 			Next cnt2
