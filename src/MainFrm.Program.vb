@@ -135,10 +135,7 @@ Partial Friend Class MainFrm
 						If Comm1.IsOpen = True Then
 							TxtStep.Text = Str(CommandNo + pageOffset)
 							TxtOut.Text = sSend
-							Dim s1 As String
-
-							s1 = sSend & vbCrLf
-							Comm1.Write((s1))
+							Comm1.Write(sSend & vbCrLf)
 							CmdStage = 1
 							' The replies are cleared before stage 1 checks them, so an
 							' acknowledgement from an earlier command is not counted for this one.
@@ -188,7 +185,7 @@ Partial Friend Class MainFrm
 		TxtOut.Text = s1
 		s1 = s1 & vbCr
 		If Comm1.IsOpen Then
-			Comm1.Write((s1))
+			Comm1.Write(s1)
 		End If
 	End Sub
 
@@ -241,7 +238,7 @@ Partial Friend Class MainFrm
 		TxtOut.Text = s1
 		s1 = s1 & vbCr
 		If Comm1.IsOpen Then
-			Comm1.Write((s1))
+			Comm1.Write(s1)
 		End If
 	End Sub
 
@@ -260,7 +257,7 @@ Partial Friend Class MainFrm
 			TxtOut.Text = s1
 			s1 = s1 & vbCr
 			If Comm1.IsOpen Then
-				Comm1.Write((s1))
+				Comm1.Write(s1)
 			End If
 		Next Cnt
 
@@ -269,7 +266,7 @@ Partial Friend Class MainFrm
 			TxtOut.Text = s1
 			s1 = s1 & vbCr
 			If Comm1.IsOpen Then
-				Comm1.Write((s1))
+				Comm1.Write(s1)
 			End If
 		Next Cnt
 	End Sub

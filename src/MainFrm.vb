@@ -133,7 +133,6 @@ Partial Friend Class MainFrm
         Dim status_bit As Short
         Dim mask As Short
         Dim nums As String
-        Dim state_i As Integer
         Dim Counter As Short
 
         nums = ""
@@ -253,7 +252,6 @@ Partial Friend Class MainFrm
             nums = Mid(sResponse, 4)
             nums = Trim(nums)
             GetVals(nums, StepperNo)
-            state_i = Val(nums)
 
             TxtPosition1.Text = sS1
             TxtPosition2.Text = sS2
