@@ -8,8 +8,8 @@ Partial Friend Class MainFrm
 
 		Dim sSend As String
 
-		' Mono's SerialPort never raises DataReceived, so there the waiting bytes are handed on here.
-		If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Comm1.IsOpen Then Comm1_OnComm(Comm1, EventArgs.Empty)
+		' Mono's SerialPort never raises DataReceived, so the waiting bytes are handed on here too.
+		If Comm1.IsOpen Then Comm1_OnComm(Comm1, EventArgs.Empty)
 
 		pageOffset = Line10.Text - 10
 
