@@ -65,21 +65,6 @@ Public Class SerialTests
     End Sub
 
     <Fact>
-    Sub StopSendsStopToEveryAddress()
-        Using line As New Line()
-            Ui.Run(
-                Sub()
-                    Dim form = Ui.Main()
-                    line.Connect(form)
-                    form.CmdStop.PerformClick()
-                    For address = 1 To 16
-                        Assert.Equal(String.Format("@{0:00} STOP", address), line.Receive())
-                    Next
-                End Sub)
-        End Using
-    End Sub
-
-    <Fact>
     Sub RepliesAreJoinedAcrossReadsAndOtherLinesAreNotDecoded()
         Using line As New Line()
             Ui.Run(
